@@ -51,6 +51,8 @@ Public Class Form1
 
     'Close Animation. Shrinks window
     Private Sub AnyForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Application.Exit below raises FormClosing again; under Mono a second Exit would recurse.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         Try
             ' Top moves 30 per pass and the loop ends once it exceeds the screen width; starting
             ' at a Top of 300 on a 1920-wide screen, that takes 55 passes.
