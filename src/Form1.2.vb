@@ -54,8 +54,8 @@ Public Class Form1
         ' Application.Exit below raises FormClosing again; under Mono a second Exit would recurse.
         If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         Try
-            ' Top moves 30 per pass and the loop ends once it exceeds the screen width; starting
-            ' at a Top of 300 on a 1920-wide screen, that takes 55 passes.
+            ' Top moves 30 per pass and the loop ends once it passes the bottom of the screen;
+            ' starting at a Top of 300 on a 1080-high screen, that takes 27 passes.
             Do
                 Me.Top += 30
                 Me.Left += 30
@@ -63,7 +63,7 @@ Public Class Form1
                 Me.Height -= 60
                 Me.Refresh()
                 System.Threading.Thread.Sleep(10)
-            Loop Until Me.Top > Screen.PrimaryScreen.Bounds.Width
+            Loop Until Me.Top > Screen.PrimaryScreen.Bounds.Height
         Catch ex As Exception
 
         End Try

@@ -91,6 +91,10 @@ Public Class EnigmaMachine
 
             p1 = CharToNumber(pair(0))
             p2 = CharToNumber(pair(1))
+            ' A letter already wired to another letter would break the swap both ways.
+            If (Plugboard(p1) <> p1 AndAlso Plugboard(p1) <> p2) OrElse (Plugboard(p2) <> p2 AndAlso Plugboard(p2) <> p1) Then
+                Throw New Exception("Invalid plugboard pair: " & pair)
+            End If
             Plugboard(p1) = p2
             Plugboard(p2) = p1
         Next

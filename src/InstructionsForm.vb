@@ -8,7 +8,8 @@ Public Class InstructionsForm
         ' Form setup
         Me.Text = "How to Use the Enigma Machine"
         ' CenterParent centres the window over its owner when it is opened with ShowDialog. A
-        ' plain Show does not apply it.
+        ' plain Show does not apply it. ShowDialog centres before Load runs, so the designer sets
+        ' it too.
         Me.StartPosition = FormStartPosition.CenterParent
         Me.MinimizeBox = False
         Me.MaximizeBox = False
