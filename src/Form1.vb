@@ -1,5 +1,5 @@
 Public Class Form1
-    Private Sub Form1_Load_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Arrays to hold the name of each rotor
         cboLeftRotor.Items.AddRange(New Object() {"I", "II", "III", "IV", "V"})
         cboMiddleRotor.Items.AddRange(New Object() {"I", "II", "III", "IV", "V"})
@@ -50,7 +50,7 @@ Public Class Form1
     End Sub
 
     'Close Animation. Shrinks window
-    Private Sub AnyForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Application.Exit below raises FormClosing again; under Mono a second Exit would recurse.
         If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         Try
@@ -73,8 +73,8 @@ Public Class Form1
 
 
     Private Sub InstructionsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles InstructionsToolStripMenuItem.Click
-        Dim thiss As New InstructionsForm
+        Dim instructions As New InstructionsForm
         ' Modal, so this form waits until the instructions close.
-        thiss.ShowDialog(Me)
+        instructions.ShowDialog(Me)
     End Sub
 End Class
